@@ -25,6 +25,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again each time ShowInTaskbar recreates the window; the form is set up once.
+        If ContextMenu1.MenuItems.Count > 0 Then Exit Sub
         ContextMenu1.MenuItems.Add("&Mostrar", AddressOf Mostrar)
         ContextMenu1.MenuItems(0).DefaultItem = True
         ContextMenu1.MenuItems.Add("-")
