@@ -95,6 +95,10 @@ Public Class Form1
         My.Settings.preguntarAntes = ckPregunta.Checked
     End Sub
 
+    Private Sub ckSonido_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSonido.CheckedChanged
+        My.Settings.sonidoON = ckSonido.Checked
+    End Sub
+
     Private Sub btChangeSound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChangeSound.Click
         Explorador.InitialDirectory = My.Application.Info.DirectoryPath
         If Explorador.ShowDialog() = Windows.Forms.DialogResult.OK Then My.Settings.archivoAudio = Explorador.FileName
@@ -218,9 +222,8 @@ Public Class Form1
 
     Private Function ObtenerImagen(ByVal nombre As String) As Image
         Select Case nombre
-            ' "Recursos" shares the trade image. Any other name, including "Sumos", gets the sumos
-            ' image.
-            Case "Recursos" : Return My.Resources.comercio
+            ' Any other name, including "Sumos", gets the sumos image.
+            Case "Recursos" : Return My.Resources.recursos
             Case "Construir" : Return My.Resources.construir
             Case "Ejercitos" : Return My.Resources.ejercitos
             Case "Ninjutsu" : Return My.Resources.ninjutsu
