@@ -36,7 +36,8 @@ Public Class FormCalculo
         If (tiempoRestante.Hours < 0) Or (tiempoRestante.Minutes < 0) Or (tiempoRestante.Seconds < 0) Then
             MessageBox.Show("No llegas a tiempo, revisa los tiempos", "Alarmas Shogun", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            _horas = tiempoRestante.Hours
+            ' The boxes go up to 24 hours, so a whole day counts as 24 of them.
+            _horas = tiempoRestante.Days * 24 + tiempoRestante.Hours
             _minutos = tiempoRestante.Minutes
             _segundos = tiempoRestante.Seconds
             ' The caller reads horas, minutos and segundos only after an OK result.
