@@ -261,7 +261,8 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub dgv_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentDoubleClick
+    ' Mono's DataGridView never raises CellContentDoubleClick, so the cell's double-click starts the edit.
+    Private Sub dgv_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellDoubleClick
         ' Only the message and time columns start an edit.
         If e.RowIndex >= 0 And e.ColumnIndex > 1 And e.ColumnIndex < 4 Then
             If MessageBox.Show("Editar", "Alarmas", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then

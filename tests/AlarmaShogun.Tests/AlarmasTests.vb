@@ -119,7 +119,7 @@ Public Class AlarmasTests
         Arrancar()
         Responder("Yes")
 
-        Lanzar(Forma.dgv, "CellContentDoubleClick", New DataGridViewCellEventArgs(2, 0))
+        Lanzar(Forma.dgv, "CellDoubleClick", New DataGridViewCellEventArgs(2, 0))
 
         Assert.Equal({"9", "03", "25", "40"}, {Forma.cbDias.Text, Forma.cbHoras.Text, Forma.cbMinutos.Text, Forma.cbSegundos.Text})
         Assert.Equal({"Negociar", "Politicas", "Partida 2"}, {Forma.tbMensaje.Text, Forma.cbTema.Text, Forma.cbPartida.Text})
@@ -137,7 +137,7 @@ Public Class AlarmasTests
         Responder("Yes")
         Responder("OK")
 
-        Lanzar(Forma.dgv, "CellContentDoubleClick", New DataGridViewCellEventArgs(3, 0))
+        Lanzar(Forma.dgv, "CellDoubleClick", New DataGridViewCellEventArgs(3, 0))
 
         Assert.Equal(2, Dialogos.Count)
         Assert.Equal({"0", "00", "00"}, {Forma.cbDias.Text, Forma.cbHoras.Text, Forma.cbMinutos.Text})
