@@ -13,8 +13,19 @@ Public Class AxWindowsMediaPlayer
 
     Public Property OcxState As AxHost.State
     Public Property URL As String = ""
-    Public ReadOnly Property Ctlcontrols As New Controles(Me)
-    Public ReadOnly Property settings As New Ajustes(Me)
+
+    ' The control's Ctlcontrols and settings objects: here the player itself serves as both.
+    Public ReadOnly Property Ctlcontrols As AxWindowsMediaPlayer
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public ReadOnly Property settings As AxWindowsMediaPlayer
+        Get
+            Return Me
+        End Get
+    End Property
 
     Public Sub BeginInit() Implements ISupportInitialize.BeginInit
     End Sub
@@ -22,41 +33,25 @@ Public Class AxWindowsMediaPlayer
     Public Sub EndInit() Implements ISupportInitialize.EndInit
     End Sub
 
+    Public Sub play()
+        Cambiar("playing")
+    End Sub
+
+    Public Sub pause()
+        Cambiar("paused")
+    End Sub
+
+    Public Sub [stop]()
+        Cambiar("stopped")
+    End Sub
+
+    ' Only "loop" is kept; other modes are ignored.
+    Public Sub setMode(ByVal modo As String, ByVal valor As Boolean)
+        If modo = "loop" Then _loop = valor
+    End Sub
+
     Private Sub Cambiar(ByVal estado As String)
         _estado = estado
         Console.WriteLine("gramola: " & _estado & If(_loop, " (loop) ", " ") & URL)
     End Sub
-
-    Public Class Controles
-        Private ReadOnly _reproductor As AxWindowsMediaPlayer
-
-        Friend Sub New(ByVal reproductor As AxWindowsMediaPlayer)
-            _reproductor = reproductor
-        End Sub
-
-        Public Sub play()
-            _reproductor.Cambiar("playing")
-        End Sub
-
-        Public Sub pause()
-            _reproductor.Cambiar("paused")
-        End Sub
-
-        Public Sub [stop]()
-            _reproductor.Cambiar("stopped")
-        End Sub
-    End Class
-
-    Public Class Ajustes
-        Private ReadOnly _reproductor As AxWindowsMediaPlayer
-
-        Friend Sub New(ByVal reproductor As AxWindowsMediaPlayer)
-            _reproductor = reproductor
-        End Sub
-
-        ' Only "loop" is kept; other modes are ignored.
-        Public Sub setMode(ByVal modo As String, ByVal valor As Boolean)
-            If modo = "loop" Then _reproductor._loop = valor
-        End Sub
-    End Class
 End Class

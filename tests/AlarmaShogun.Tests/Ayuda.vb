@@ -58,14 +58,18 @@ Public MustInherit Class Ayuda
         Return Forma
     End Function
 
-    ''' <summary>Closes the program as on exit, with the shutdown that saves the preferences, and
-    ''' starts it again.</summary>
+    ''' <summary>Closes the program as on exit and starts it again.</summary>
     Protected Sub Reiniciar()
         Forma.Close()
         Forma.Dispose()
+        Apagar()
+        Arrancar()
+    End Sub
+
+    ''' <summary>The program's shutdown, whose handler saves the preferences; then they are read again.</summary>
+    Protected Shared Sub Apagar()
         GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnShutdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(AlarmaShogun.My.Application, Nothing)
         AlarmaShogun.My.Settings.Reload()
-        Arrancar()
     End Sub
 
     Protected Sub Esperar(ByVal hasta As Func(Of Boolean), Optional ByVal segundos As Integer = 10)

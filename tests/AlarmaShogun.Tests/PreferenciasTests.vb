@@ -67,8 +67,7 @@ Public Class PreferenciasTests
         Assert.False(Forma.Visible)
         Assert.StartsWith("gramola: stopped", Salida.ToString)
         Assert.Contains("luchar", File.ReadAllText(Contenido))
-        GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnShutdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(AlarmaShogun.My.Application, Nothing)
-        AlarmaShogun.My.Settings.Reload()
+        Apagar()
         Assert.False(AlarmaShogun.My.Settings.preguntarAntes)
     End Sub
 End Class
