@@ -51,7 +51,7 @@ Public Class AlarmasTests
         Forma.btAlarmaOFF.PerformClick()
 
         Assert.False(Forma.PanelAlarma.Visible)
-        Assert.StartsWith("gramola: stopped", Salida.ToString.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries).Last())
+        Assert.StartsWith("gramola: stopped", UltimaLinea())
     End Sub
 
     <Fact>
@@ -67,7 +67,7 @@ Public Class AlarmasTests
         Esperar(Function() Forma.PanelAlarma.Visible)
 
         Assert.Equal("segunda", Forma.tbMensajeAlarma.Text)
-        Assert.StartsWith("gramola: paused", Salida.ToString.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries).Last())
+        Assert.StartsWith("gramola: paused", UltimaLinea())
     End Sub
 
     <Fact>

@@ -132,6 +132,11 @@ Public MustInherit Class Ayuda
         control.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {argumentos.GetType()}, Nothing).Invoke(control, {argumentos})
     End Sub
 
+    ''' <summary>The last line the media-player stand-in wrote.</summary>
+    Protected Function UltimaLinea() As String
+        Return Salida.ToString.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries).Last()
+    End Function
+
     Protected Shared Function Color0(ByVal imagen As Object) As Color
         Return CType(imagen, Bitmap).GetPixel(0, 0)
     End Function
