@@ -238,6 +238,9 @@ Public Class Form1
         ' Column layout: 0 image, 1 theme, 2 message, 3 time, 4 state, 5 delete.
         If e.RowIndex >= 0 And e.ColumnIndex = 5 Then
             Dim estado As New FormPregunta(dgv.Rows(e.RowIndex).Cells(2).Value.ToString, dgv.Rows(e.RowIndex).Cells(1).Value.ToString)
+            ' Mono's grid scrolls its current cell into view when that cell's row is removed, which hides
+            ' the first column: the clicked cell is let go first.
+            dgv.CurrentCell = Nothing
             If ckPregunta.Checked Then
                 If estado.ShowDialog = Windows.Forms.DialogResult.Yes Then
                     dgv.Rows.RemoveAt(e.RowIndex)
@@ -312,6 +315,7 @@ Public Class Form1
 
                 ' The row is removed and saved at once. The alarm exists again only if the user
                 ' presses OK with the loaded fields.
+                dgv.CurrentCell = Nothing ' Mono, as in dgv_CellContentClick
                 dgv.Rows.RemoveAt(e.RowIndex)
                 GuardarDatagridview(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\contenido.xml")
             End If

@@ -145,6 +145,30 @@ Public Class AlarmasTests
     End Sub
 
     <Fact>
+    Public Sub EliminarYEditar_DejanVerLaColumnaDelTema()
+        Guardar(Contenido, {"Politicas", "pactar", 600, True}, {"Sumos", "luchar", 1200, True}, {"Comercio", "vender", 1800, True})
+        Arrancar()
+        Forma.ckPregunta.Checked = False
+        ' The mouse press makes the cell current, as a user's click does before the cell's events.
+        Dim pulsar = Sub(columna As Integer)
+                         Dim celda = Forma.dgv.GetCellDisplayRectangle(columna, 0, False)
+                         Lanzar(Forma.dgv, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, celda.X + 4, celda.Y + 4, 0))
+                     End Sub
+
+        pulsar(5)
+        Lanzar(Forma.dgv, "CellContentClick", New DataGridViewCellEventArgs(5, 0))
+        Assert.Equal(0, Forma.dgv.HorizontalScrollingOffset)
+
+        pulsar(3)
+        Responder("Yes")
+        Lanzar(Forma.dgv, "CellDoubleClick", New DataGridViewCellEventArgs(3, 0))
+        Forma.btAlarmaON.PerformClick()
+
+        Assert.Equal(2, Forma.dgv.Rows.Count)
+        Assert.Equal(0, Forma.dgv.HorizontalScrollingOffset)
+    End Sub
+
+    <Fact>
     Public Sub Cabecera_OrdenaPorTemaYCadaClicGiraElOrden()
         Guardar(Contenido, {"Comercio", "a", 600, True}, {"Sumos", "b", 1200, True}, {"Ninjutsu", "c", 1800, True})
         Arrancar()
