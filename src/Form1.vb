@@ -22,6 +22,8 @@ Public Class Form1
         gramola = Nothing
         GuardarDatagridview(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\contenido.xml")
         ShowInTaskbar = False
+        ' Mono otherwise takes the icon out of the tray in its finalizer, after the X connection has closed.
+        NotifyIcon1.Visible = False
     End Sub
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -448,7 +450,8 @@ Public Class Form1
     End Sub
 
     Private Sub NotifyIcon1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIcon1.Click
-        Restaurar()
+        ' Mono raises Click for the right-button release too, after the menu's Salir has closed the form.
+        If NotifyIcon1.Visible Then Restaurar()
     End Sub
 
     Private Sub Salir_Click(ByVal sender As Object, ByVal e As System.EventArgs)

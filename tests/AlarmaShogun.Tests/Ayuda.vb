@@ -127,8 +127,8 @@ Public MustInherit Class Ayuda
         Return Nothing
     End Function
 
-    ''' <summary>Raises a control's own event, as a click on it would.</summary>
-    Protected Shared Sub Lanzar(ByVal control As Control, ByVal evento As String, ByVal argumentos As EventArgs)
+    ''' <summary>Raises a control's or the tray icon's own event, as a click on it would.</summary>
+    Protected Shared Sub Lanzar(ByVal control As ComponentModel.Component, ByVal evento As String, ByVal argumentos As EventArgs)
         control.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {argumentos.GetType()}, Nothing).Invoke(control, {argumentos})
     End Sub
 

@@ -56,15 +56,17 @@ Public Class PreferenciasTests
     End Sub
 
     <Fact>
-    Public Sub Salir_ParaElSonidoGuardaLasAlarmasYLasPreferencias()
+    Public Sub Salir_ParaElSonidoGuardaLasAlarmasYLasPreferenciasYQuitaElIcono()
         Guardar(Contenido, {"Sumos", "luchar", 600, True})
         Arrancar()
         Forma.ckPregunta.Checked = False
         Dim salir As MenuItem = Forma.NotifyIcon1.ContextMenu.MenuItems(2)
 
         salir.PerformClick()
+        ' Mono raises the tray icon's Click for the right-button release after its menu has run.
+        Lanzar(Forma.NotifyIcon1, "Click", EventArgs.Empty)
 
-        Assert.False(Forma.Visible)
+        Assert.False(Forma.Visible Or Forma.NotifyIcon1.Visible)
         Assert.StartsWith("gramola: stopped", Salida.ToString)
         Assert.Contains("luchar", File.ReadAllText(Contenido))
         Apagar()
