@@ -34,9 +34,12 @@ Public Class Form1
         ContextMenu1.MenuItems.Add("-")
         ContextMenu1.MenuItems.Add("&Salir", AddressOf Salir_Click)
 
-        ' The alarm panel is placed and sized here over the list, replacing the designer values.
-        PanelAlarma.Location = New Point(31, 34)
-        PanelAlarma.Size = New Size(441, 370)
+        ' The alarm panel is placed and sized here over the list, replacing the designer values. They
+        ' are scaled as the form's font scaled its controls from the designer's 6 x 13: at 7 x 14 the
+        ' panel is 514 x 398.
+        Dim escala As New SizeF(CurrentAutoScaleDimensions.Width / 6, CurrentAutoScaleDimensions.Height / 13)
+        PanelAlarma.Location = New Point(31 * escala.Width, 34 * escala.Height)
+        PanelAlarma.Size = New Size(441 * escala.Width, 370 * escala.Height)
         PanelAlarma.Visible = False
 
         cbDias.Text = "0"
@@ -85,11 +88,12 @@ Public Class Form1
             Me.Visible = False
             ShowInTaskbar = False
         ElseIf WindowState = FormWindowState.Maximized Then
-            ' Centres the 488-pixel-wide controls. For example, a 700-pixel width gives (700 -
-            ' 488) \ 2 = 106.
-            Panel1.Location = New Point((My.Computer.Screen.Bounds.Width - 488) \ 2, 4)
+            ' Centres the controls, 488 pixels wide with the designer's 6-pixel-wide font and scaled
+            ' with the form's. For example, a 700-pixel width gives (700 - 488) \ 2 = 106, and with a
+            ' 7-pixel-wide font (700 - 569) \ 2 = 65.
+            Panel1.Location = New Point((My.Computer.Screen.Bounds.Width - 488 * CurrentAutoScaleDimensions.Width / 6) \ 2, 4)
         ElseIf WindowState = FormWindowState.Normal Then
-            Panel1.Location = New Point((Me.Width - 488) \ 2, 4)
+            Panel1.Location = New Point((Me.Width - 488 * CurrentAutoScaleDimensions.Width / 6) \ 2, 4)
         End If
     End Sub
 

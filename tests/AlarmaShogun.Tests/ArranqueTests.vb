@@ -17,4 +17,18 @@ Public Class ArranqueTests
         Assert.True(Forma.NotifyIcon1.Visible)
         Assert.Equal({"&Mostrar", "-", "&Salir"}, Forma.NotifyIcon1.ContextMenu.MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub Arranque_MuestraEnterosLosBotonesYElPanelDeAlarma()
+        Arrancar()
+
+        For Each boton As Control In {Forma.btCalculadora, Forma.btAlarmaON}
+            Dim enLaForma As Rectangle = boton.Bounds
+            enLaForma.Offset(Forma.Panel1.Location)
+            Assert.True(Forma.ClientRectangle.Contains(enLaForma), boton.Name)
+        Next
+        For Each hijo As Control In {Forma.btAlarmaOFF, Forma.tbMensajeAlarma}
+            Assert.True(Forma.PanelAlarma.ClientRectangle.Contains(hijo.Bounds), hijo.Name)
+        Next
+    End Sub
 End Class

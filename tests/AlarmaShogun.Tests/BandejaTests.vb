@@ -16,7 +16,7 @@ Public Class BandejaTests
         Assert.Equal(FormWindowState.Normal, Forma.WindowState)
         Assert.Equal(1, Forma.dgv.Rows.Count)
 
-        Dim centrado As Integer = (Screen.PrimaryScreen.Bounds.Width - 488) \ 2
+        Dim centrado As Integer = (Screen.PrimaryScreen.Bounds.Width - 488 * Forma.CurrentAutoScaleDimensions.Width / 6) \ 2
         Forma.WindowState = FormWindowState.Maximized
         Esperar(Function() Forma.Panel1.Left > centrado - 8, 3)
         Assert.InRange(Forma.Panel1.Left, centrado - 8, centrado + 8)
