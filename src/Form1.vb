@@ -207,7 +207,8 @@ Public Class Form1
                 Using lector As System.Xml.XmlReader = System.Xml.XmlReader.Create(FI.FullName, ajustes)
                     tabla.ReadXml(lector)
                 End Using
-                FI.Delete()
+                ' Only the program's own list is consumed; a file chosen for import is left where it is.
+                If nombreFichero = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\contenido.xml" Then FI.Delete()
                 For Each row As DataRow In tabla.Rows
                     ' Any value other than "False", including an empty cell, loads as active.
                     If row(3).ToString <> "False" Then
@@ -256,6 +257,7 @@ Public Class Form1
                 dgv.Rows.RemoveAt(e.RowIndex)
                 ActivarAlarma()
             End If
+            estado.Dispose()
         ElseIf e.RowIndex >= 0 And e.ColumnIndex = 4 Then
             With dgv.Rows(e.RowIndex)
                 If CType(.Cells(e.ColumnIndex).Value, Image).Tag Is "on" Then
@@ -319,11 +321,11 @@ Public Class Form1
                 ' cleared.
                 cbTema.SelectedIndex = cbTema.FindStringExact(dgv.Rows(e.RowIndex).Cells(1).Value.ToString)
 
-                ' The row is removed and saved at once. The alarm exists again only if the user
-                ' presses OK with the loaded fields.
+                ' The row is removed, saved and the timer armed for the next alarm at once. The alarm
+                ' exists again only if the user presses OK with the loaded fields.
                 dgv.CurrentCell = Nothing ' Mono, as in dgv_CellContentClick
                 dgv.Rows.RemoveAt(e.RowIndex)
-                GuardarDatagridview(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\contenido.xml")
+                ActivarAlarma()
             End If
         End If
     End Sub
@@ -511,8 +513,8 @@ Public Class Form1
             If tbMensaje.Text = "" Then tbMensaje.Text = "Enviar ejercito a defender"
             ' This creates the alarm through the normal OK path, including the multi-game prefix.
             btAlarmaON.PerformClick()
-            Me.TopMost = ckSiempreVisible.Checked
         End If
+        Me.TopMost = ckSiempreVisible.Checked
         venanta.Dispose()
         venanta = Nothing
     End Sub

@@ -125,6 +125,7 @@ Public Class AlarmasTests
         Assert.Equal({"Negociar", "Politicas", "Partida 2"}, {Forma.tbMensaje.Text, Forma.cbTema.Text, Forma.cbPartida.Text})
         Assert.Equal(0, Forma.dgv.Rows.Count)
         Assert.DoesNotContain("Negociar", File.ReadAllText(Contenido))
+        Assert.False(Forma.Timer1.Enabled)
     End Sub
 
     <Fact>

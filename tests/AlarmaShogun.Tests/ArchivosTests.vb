@@ -25,6 +25,7 @@ Public Class ArchivosTests
         Assert.Null(CType(filas(1).Cells(4).Value, Image).Tag)
         Assert.True(Forma.Timer1.Enabled)
         Assert.Contains("entrenar", File.ReadAllText(Contenido))
+        Assert.True(File.Exists(fichero))
     End Sub
 
     <Fact>
