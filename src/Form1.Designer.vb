@@ -45,7 +45,7 @@ Partial Class Form1
         Me.dgvDescripcion = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dgvHora = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dgvEstado = New System.Windows.Forms.DataGridViewImageColumn
-        Me.dbvCancelar = New System.Windows.Forms.DataGridViewImageColumn
+        Me.dgvCancelar = New System.Windows.Forms.DataGridViewImageColumn
         Me.Label3 = New System.Windows.Forms.Label
         Me.tbMensaje = New System.Windows.Forms.TextBox
         Me.btAlarmaON = New System.Windows.Forms.Button
@@ -245,7 +245,7 @@ Partial Class Form1
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgv.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvTema, Me.dgvTemaDescripcion, Me.dgvDescripcion, Me.dgvHora, Me.dgvEstado, Me.dbvCancelar})
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgvTema, Me.dgvTemaDescripcion, Me.dgvDescripcion, Me.dgvHora, Me.dgvEstado, Me.dgvCancelar})
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -305,13 +305,13 @@ Partial Class Form1
         Me.dgvEstado.ReadOnly = True
         Me.dgvEstado.Width = 28
         '
-        'dbvCancelar
+        'dgvCancelar
         '
-        Me.dbvCancelar.HeaderText = ""
-        Me.dbvCancelar.Name = "dbvCancelar"
-        Me.dbvCancelar.ReadOnly = True
-        Me.dbvCancelar.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dbvCancelar.Width = 28
+        Me.dgvCancelar.HeaderText = ""
+        Me.dgvCancelar.Name = "dgvCancelar"
+        Me.dgvCancelar.ReadOnly = True
+        Me.dgvCancelar.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgvCancelar.Width = 28
         '
         'Label3
         '
@@ -565,7 +565,7 @@ Partial Class Form1
     Friend WithEvents dgvDescripcion As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dgvHora As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dgvEstado As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents dbvCancelar As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents dgvCancelar As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents ckPartidas As System.Windows.Forms.CheckBox
 
 End Class

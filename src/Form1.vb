@@ -500,13 +500,13 @@ Public Class Form1
     End Sub
 
     Private Sub btCalculadora_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCalculadora.Click
-        Dim venanta As New FormCalculo(ckSiempreVisible.Checked)
+        Dim ventana As New FormCalculo(ckSiempreVisible.Checked)
         Me.TopMost = False
-        If venanta.ShowDialog = Windows.Forms.DialogResult.OK Then
-            cbHoras.SelectedIndex = venanta.horas
-            cbMinutos.SelectedIndex = venanta.minutos
+        If ventana.ShowDialog = Windows.Forms.DialogResult.OK Then
+            cbHoras.SelectedIndex = ventana.horas
+            cbMinutos.SelectedIndex = ventana.minutos
             ' Same 10-second bucket as the edit path.
-            cbSegundos.SelectedIndex = venanta.segundos \ 10
+            cbSegundos.SelectedIndex = ventana.segundos \ 10
             ' Index 2 is "Ejercitos" and index 3 is "Ninjutsu". Any other theme is switched to
             ' "Ejercitos".
             If cbTema.SelectedIndex <> 2 And cbTema.SelectedIndex <> 3 Then cbTema.SelectedIndex = 2
@@ -515,8 +515,8 @@ Public Class Form1
             btAlarmaON.PerformClick()
         End If
         Me.TopMost = ckSiempreVisible.Checked
-        venanta.Dispose()
-        venanta = Nothing
+        ventana.Dispose()
+        ventana = Nothing
     End Sub
 
     Private Sub cbPartida_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbPartida.Leave
