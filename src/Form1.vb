@@ -81,7 +81,7 @@ Public Class Form1
         cbPartida.SelectedIndex = 0
     End Sub
 
-    Private Sub FormMenu_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Minimizing hides the form to the tray. The tray icon or its menu brings it back through
         ' Restaurar.
         If WindowState = FormWindowState.Minimized Then
@@ -131,7 +131,7 @@ Public Class Form1
             imagenEstado = ObtenerImagen(cbTema.Text)
 
             ' The "game: " prefix written here must match the one stripped in
-            ' dgv_CellContentDoubleClick.
+            ' dgv_CellDoubleClick.
             If My.Settings.Multijuego Then tbMensaje.Text = cbPartida.Text & ": " + tbMensaje.Text
 
             dgv.Rows.Add(imagenEstado, cbTema.Text, tbMensaje.Text, tiempo, imagenTiempo, My.Resources.delete2)
@@ -273,7 +273,7 @@ Public Class Form1
     End Sub
 
     ' Mono's DataGridView never raises CellContentDoubleClick, so the cell's double-click starts the edit.
-    Private Sub dgv_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellDoubleClick
+    Private Sub dgv_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellDoubleClick
         ' Only the message and time columns start an edit.
         If e.RowIndex >= 0 And e.ColumnIndex > 1 And e.ColumnIndex < 4 Then
             If MessageBox.Show("Editar", "Alarmas", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -494,9 +494,6 @@ Public Class Form1
         End If
         ventana.Dispose()
         ventana = Nothing
-    End Sub
-
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
     Private Sub btCalculadora_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCalculadora.Click
