@@ -157,7 +157,7 @@ Public Class Form1
             ' The wait is rounded to whole seconds before converting to milliseconds. For example,
             ' 90.4 s left gives 90 and an Interval of 90000. This branch only runs while the
             ' target is still ahead of Now.
-            Timer1.Interval = Integer.Parse(Math.Round(tiempo.Subtract(ahora).TotalSeconds).ToString) * 1000
+            Timer1.Interval = CInt(Math.Round(tiempo.Subtract(ahora).TotalSeconds)) * 1000
             Timer1.Start()
         Else
             ' End stops the process without raising FormClosing. ActivarAlarma has already saved
@@ -289,17 +289,17 @@ Public Class Form1
                     Dim diferencia As TimeSpan = tiempo.Subtract(ahora)
                     ' cbDias only goes up to 9, so longer waits are capped. For example, 12 days
                     ' shows as 9.
-                    If Integer.Parse(Math.Round(diferencia.Days).ToString) > 9 Then
+                    If diferencia.Days > 9 Then
                         cbDias.Text = "9"
                     Else
-                        cbDias.SelectedIndex = Integer.Parse(Math.Round(tiempo.Subtract(ahora).Days).ToString)
+                        cbDias.SelectedIndex = diferencia.Days
                     End If
                     ' Hours 0-23 and minutes 0-59 equal their item index in the combos.
-                    cbHoras.SelectedIndex = Integer.Parse(Math.Round(tiempo.Subtract(ahora).Hours).ToString)
-                    cbMinutos.SelectedIndex = Integer.Parse(Math.Round(tiempo.Subtract(ahora).Minutes).ToString)
+                    cbHoras.SelectedIndex = diferencia.Hours
+                    cbMinutos.SelectedIndex = diferencia.Minutes
                     ' cbSegundos lists 10-second steps. For example, 37 s becomes index 3, which
                     ' is "30".
-                    cbSegundos.SelectedIndex = Integer.Parse(Math.Round(tiempo.Subtract(ahora).Seconds).ToString) \ 10
+                    cbSegundos.SelectedIndex = diferencia.Seconds \ 10
                 End If
                 Dim mensaje As String = dgv.Rows(e.RowIndex).Cells(2).Value.ToString
                 If My.Settings.Multijuego Then
@@ -374,7 +374,6 @@ Public Class Form1
         Else
             FI = New FileInfo(My.Settings.archivoAudio)
             If Not FI.Exists Then
-                FI = Nothing
                 FI = New FileInfo(ArchivoPorDefecto)
             End If
         End If
