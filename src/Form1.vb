@@ -54,7 +54,7 @@ Public Class Form1
         Explorador.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
 
         dgv.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
-        With dgv.Columns(2)
+        With dgvDescripcion
             .DefaultCellStyle.WrapMode = DataGridViewTriState.True
             .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         End With
@@ -141,8 +141,8 @@ Public Class Form1
             cbMinutos.Text = "00"
             cbSegundos.Text = "00"
 
-            ' Column 3 holds DateTime values, so this sort is chronological.
-            dgv.Sort(dgv.Columns(3), System.ComponentModel.ListSortDirection.Ascending)
+            ' dgvHora holds DateTime values, so this sort is chronological.
+            dgv.Sort(dgvHora, System.ComponentModel.ListSortDirection.Ascending)
             ActivarAlarma()
         Else
             MessageBox.Show("Revisa el tiempo, por favor", "Alarma incompleta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -221,7 +221,7 @@ Public Class Form1
                     End If
                 Next
                 dgv.ClearSelection()
-                dgv.Sort(dgv.Columns(3), System.ComponentModel.ListSortDirection.Ascending)
+                dgv.Sort(dgvHora, System.ComponentModel.ListSortDirection.Ascending)
             Catch ex As Exception
             End Try
         End If
@@ -340,7 +340,7 @@ Public Class Form1
             Else
                 direccion = ComponentModel.ListSortDirection.Ascending
             End If
-            dgv.Sort(dgv.Columns(1), direccion)
+            dgv.Sort(dgvTemaDescripcion, direccion)
         End If
     End Sub
 
