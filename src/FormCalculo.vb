@@ -1,7 +1,4 @@
-Imports System.Windows.Forms
-
 Public Class FormCalculo
-    Inherits Form
 
     Public ReadOnly Property horas As Integer
         Get
